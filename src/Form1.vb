@@ -187,7 +187,7 @@ Public Class Form1
     End Sub
 
     Public Sub ToDoWrite(Title As String, Text As String, Bikou As String, Category As String)
-        CSVDataSet.CSVDataTable.AddCSVDataTableRow(Title, Text.Replace(vbCrLf, Nothing), Bikou, Category, "未完了")
+        CSVDataSet.CSVDataTable.AddCSVDataTableRow(Title, Text.Replace(Environment.NewLine, Nothing), Bikou, Category, "未完了")
         Save()
     End Sub
 
@@ -223,10 +223,10 @@ Public Class Form1
 
                 Select Case result
                     Case MsgBoxResult.Yes
-                        DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+                        CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
                 End Select
             Else
-                DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+                CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
             End If
             Save()
         Catch ex As NullReferenceException
@@ -251,12 +251,12 @@ Public Class Form1
             result = CType(MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
             Select Case result
                 Case MsgBoxResult.Yes
-                    DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+                    CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
             End Select
         Else
-            DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+            CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
         End If
-
+        Save()
     End Sub
     Public Sub Save()
         'カレンダーのパスを取得

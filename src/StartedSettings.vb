@@ -10,10 +10,12 @@ Public Class StartedSettings
     End Sub
 
     ''' <summary>
-    ''' CheckedChanged also fires when this option is cleared, so switching back to Documents opens
-    ''' the folder dialog too.
+    ''' CheckedChanged also fires when this option is cleared; only its checking opens the folder dialog.
     ''' </summary>
     Private Sub MySelectedRadioButton_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MySelectedRadioButton.CheckedChanged
+        If MySelectedRadioButton.Checked = False Then
+            Exit Sub
+        End If
         SelectedSaveFolderTextBox.ReadOnly = False
 
         If (FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
