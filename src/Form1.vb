@@ -121,6 +121,7 @@ Public Class Form1
     Dim plugins As Iplugins.Plugin.IPlugin()
     Private Sub Pluginset()
         Dim pinfos As PluginInfo() = PluginInfo.FindPlugins()
+        プラグインPToolStripMenuItem.DropDownItems.Insert(1, New ToolStripMenuItem("インストールされているプラグイン(&I)", Nothing, New EventHandler(AddressOf menuAbout_Click)))
         ReDim plugins(pinfos.Length - 1)
         For i As Integer = 0 To plugins.Length - 1
             plugins(i) = CType(pinfos(i).CreateInstance(Me), Iplugins.Plugin.IPlugin)
