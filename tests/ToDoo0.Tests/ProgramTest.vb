@@ -92,6 +92,8 @@ Public MustInherit Class ProgramTest
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        ' Lets Mono hand the windows' destruction to the X server.
+        Application.DoEvents()
         Global.ToDoo0.My.MyProject.Forms.Form1 = Nothing
         For Each name In {"Settings.xml", "p.t0d0dat"}
             File.Delete(Path.Combine(AppDir, name))
