@@ -1,13 +1,11 @@
 ''' <summary>
-''' プラグインの情報(DLLのパスとクラス名)
+''' プラグインの情報(pluginsフォルダのDLLにある、IPluginを実装したクラス)
 ''' </summary>
 Public Class PluginInfo
-    Private _location As String
-    Private _className As String
+    Private _type As Type
 
-    Private Sub New(ByVal path As String, ByVal cls As String)
-        Me._location = path
-        Me._className = cls
+    Private Sub New(ByVal t As Type)
+        Me._type = t
     End Sub
 
     ''' <summary>
@@ -23,7 +21,7 @@ Public Class PluginInfo
             Dim asm As Reflection.Assembly = Reflection.Assembly.LoadFrom(dll)
             For Each t As Type In asm.GetExportedTypes()
                 If t.IsClass AndAlso Not t.IsAbstract AndAlso GetType(Iplugins.Plugin.IPlugin).IsAssignableFrom(t) Then
-                    plugins.Add(New PluginInfo(dll, t.FullName))
+                    plugins.Add(New PluginInfo(t))
                 End If
             Next
         Next
@@ -34,8 +32,7 @@ Public Class PluginInfo
     ''' プラグインのクラスのインスタンスを作り、ホストを渡す
     ''' </summary>
     Public Function CreateInstance(ByVal host As Iplugins.Plugin.IPluginHost) As Iplugins.Plugin.IPlugin
-        Dim asm As Reflection.Assembly = Reflection.Assembly.LoadFrom(Me._location)
-        Dim plugin As Iplugins.Plugin.IPlugin = CType(asm.CreateInstance(Me._className), Iplugins.Plugin.IPlugin)
+        Dim plugin As Iplugins.Plugin.IPlugin = CType(Activator.CreateInstance(Me._type), Iplugins.Plugin.IPlugin)
         plugin.Host = host
         Return plugin
     End Function
