@@ -51,6 +51,7 @@ Public Class Form1
         If File.Exists(Application.StartupPath + "\\p.t0d0dat") Then
             Dim srp As New StreamReader(Application.StartupPath + "\\p.t0d0dat")
             Dim stre As String = srp.ReadToEnd()
+            srp.Close()
             Dim rawdata As Byte() = Convert.FromBase64String(stre)
             Dim stre2 As String = System.Text.Encoding.UTF8.GetString(rawdata)
             Dim rawdata2 As Byte() = Convert.FromBase64String(stre2)
@@ -108,7 +109,9 @@ Public Class Form1
         While sr.Peek() >= 0
             '1行読み込む
             line = sr.ReadLine()
-            values = line.Split(sp)
+            values = CsvSplit(line, sp)
+            '項目が5つに満たない行(空行など)は読み飛ばす
+            If values Is Nothing OrElse values.Length < 5 Then Continue While
 
             CSVDataSet.CSVDataTable.AddCSVDataTableRow(values(0), values(1), values(2), values(3), values(4))
         End While
@@ -176,7 +179,9 @@ Public Class Form1
         While sr.Peek() >= 0
             '1行読み込む
             lines = sr.ReadLine()
-            valuess = lines.Split(sps)
+            valuess = CsvSplit(lines, sps)
+            '項目が5つに満たない行(空行など)は読み飛ばす
+            If valuess Is Nothing OrElse valuess.Length < 5 Then Continue While
 
             CSVDataSet.CSVDataTable.AddCSVDataTableRow(valuess(0), valuess(1), valuess(2), valuess(3), valuess(4))
         End While
@@ -193,14 +198,17 @@ Public Class Form1
     End Sub
 
     Public Sub Add(plugin As Iplugins.Plugin.IPlugin, Title As String, Text As String, Bikou As String, Category As String, dates As String) Implements Iplugins.Plugin.IPluginHost.Add
-        CSVDataSet.CSVDataTable.AddCSVDataTableRow(Title, Text.Replace(vbCrLf, Nothing), Bikou, Category, "未完了")
+        '表示中の日なら表に加えてその日の全行を書き直し、別の日ならその日のCSVにこの行だけを書き足す
+        Dim shown As Boolean = (dates.Replace("/", "-") = CStr(MonthCalendar1.SelectionRange.Start.Date).Replace("/", "-"))
+        Dim table As CSVDataSet.CSVDataTableDataTable = If(shown, CSVDataSet.CSVDataTable, New CSVDataSet.CSVDataTableDataTable)
+        table.AddCSVDataTableRow(Title, Text.Replace(vbCrLf, Nothing), Bikou, Category, "未完了")
 
         Dim str As String
-        Dim sw As New StreamWriter(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv", False)
+        Dim sw As New StreamWriter(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv", Not shown)
 
-        For Each dt As CSVDataSet.CSVDataTableRow In CSVDataSet.CSVDataTable
+        For Each dt As CSVDataSet.CSVDataTableRow In table
 
-            str = dt.タイトル & "," & dt.内容 & "," & dt.備考 & "," & dt.カテゴリ & "," & dt.進行状況
+            str = CsvField(dt.タイトル) & "," & CsvField(dt.内容) & "," & CsvField(dt.備考) & "," & CsvField(dt.カテゴリ) & "," & dt.進行状況
             '出力する
             sw.WriteLine(str)
         Next
@@ -247,17 +255,21 @@ Public Class Form1
     End Sub
 
     Private Sub 削除DToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 削除DToolStripMenuItem.Click
-        If DialogShow = True Then
-            Dim result As MsgBoxResult
-            result = CType(MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
-            Select Case result
-                Case MsgBoxResult.Yes
-                    CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
-            End Select
-        Else
-            CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
-        End If
-        Save()
+        Try
+            If DialogShow = True Then
+                Dim result As MsgBoxResult
+                result = CType(MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
+                Select Case result
+                    Case MsgBoxResult.Yes
+                        CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
+                End Select
+            Else
+                CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
+            End If
+            Save()
+        Catch ex As NullReferenceException
+            MessageBox.Show("この行は削除できません。")
+        End Try
     End Sub
     Public Sub Save()
         'カレンダーのパスを取得
@@ -269,13 +281,33 @@ Public Class Form1
         Dim str As String
         Dim sw As New StreamWriter(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv", False)
         For Each dt As CSVDataSet.CSVDataTableRow In CSVDataSet.CSVDataTable
-            str = dt.タイトル & "," & dt.内容 & "," & dt.備考 & "," & dt.カテゴリ & "," & dt.進行状況
+            str = CsvField(dt.タイトル) & "," & CsvField(dt.内容) & "," & CsvField(dt.備考) & "," & CsvField(dt.カテゴリ) & "," & dt.進行状況
             '出力する
             sw.WriteLine(str)
         Next
         sw.Close()
         sw.Dispose()
     End Sub
+    '「,」か「"」を含む項目は「"」で囲む(中の「"」は2つ重ねる)
+    Private Shared Function CsvField(field As String) As String
+        If field.Contains(",") OrElse field.Contains("""") Then
+            Return """" & field.Replace("""", """""") & """"
+        End If
+        Return field
+    End Function
+    '1行を区切り文字で項目に分ける(「"」で囲まれた項目の中では分けない)
+    Private Shared Function CsvSplit(line As String, sp As Char()) As String()
+        Dim parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(New StringReader(line))
+        parser.SetDelimiters(New String(sp))
+        parser.TrimWhiteSpace = False
+        Try
+            CsvSplit = parser.ReadFields()
+        Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
+            '「"」で始まっても囲まれていない項目(「"」を囲まずに書いていた頃の行)
+            CsvSplit = line.Split(sp)
+        End Try
+        parser.Close()
+    End Function
     Private Sub データフォルダを開くOToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles データフォルダを開くOToolStripMenuItem.Click
         Process.Start(svdir.Value & "\\Files\")
     End Sub

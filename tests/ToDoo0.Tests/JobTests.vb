@@ -60,6 +60,25 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub CommasAndQuotesInAToDoStayInTheirFields()
+        WriteSettings(False)
+        Dim main = Start()
+        Answer(Sub(d)
+                   Dim w = CType(d, Global.ToDoo0.WriteForm)
+                   w.TitleTextBox.Text = "牛乳, パン"
+                   w.TextTextBox.Text = "2本"
+                   w.BikouTextBox.Text = """朝"""
+                   w.CategoryTextBox.Text = "買い物"
+                   w.OKButton.PerformClick()
+               End Sub)
+        main.AddButton.PerformClick()
+
+        SelectDay(main, Date.Today)
+
+        Assert.Equal({"牛乳, パン", "2本", """朝""", "買い物", "未完了"}, main.DataGridView1.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))
+    End Sub
+
+    <Fact>
     Public Sub DeleteFromTheMenuRemovesTheCurrentRowAndSavesIt()
         WriteSettings(True)
         File.WriteAllLines(DayFile(Date.Today), {"一,a,,x,未完了", "二,b,,y,未完了"})
@@ -79,18 +98,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub DeleteButtonWithoutARowSaysItCannotDelete()
+    Public Sub DeleteWithoutARowSaysItCannotDelete()
         WriteSettings(False)
         Dim main = Start()
-        Dim said As String = Nothing
-        Answer(Sub(d)
-                   said = Message(d)
-                   Click(d, "OK")
-               End Sub)
 
+        Answer(AddressOf Ok)
         main.DelButton.PerformClick()
+        Answer(AddressOf Ok)
+        main.削除DToolStripMenuItem.PerformClick()
 
-        Assert.Equal("この行は削除できません。", said)
+        Assert.Equal({"この行は削除できません。", "この行は削除できません。"}, Said)
     End Sub
 
     <Fact>
@@ -177,23 +194,18 @@ Public Class JobTests
     Public Sub PasswordRefusesEmptyAndDifferingEntriesAndIsAskedForAtTheNextStart()
         WriteSettings(True)
         Dim main = Start()
-        Dim said As New List(Of String)
         Dim yes As Action(Of Form) = Sub(d) Click(d, "Yes")
-        Dim ok As Action(Of Form) = Sub(d)
-                                        said.Add(Message(d))
-                                        Click(d, "OK")
-                                    End Sub
 
-        Answer(yes, Sub(d) Enter(d, ""), ok)
+        Answer(yes, Sub(d) Enter(d, ""), AddressOf Ok)
         main.パスワード設定PToolStripMenuItem.PerformClick()
-        Answer(yes, Sub(d) Enter(d, "abc"), Sub(d) Enter(d, "abd"), ok)
+        Answer(yes, Sub(d) Enter(d, "abc"), Sub(d) Enter(d, "abd"), AddressOf Ok)
         main.パスワード設定PToolStripMenuItem.PerformClick()
         Assert.False(File.Exists(Path.Combine(AppDir, "p.t0d0dat")))
-        Answer(yes, Sub(d) Enter(d, "abc"), Sub(d) Enter(d, "abc"), ok, yes, ok, ok)
+        Answer(yes, Sub(d) Enter(d, "abc"), Sub(d) Enter(d, "abc"), AddressOf Ok, yes, AddressOf Ok, AddressOf Ok)
         main.パスワード設定PToolStripMenuItem.PerformClick()
 
         main.Dispose()
-        Answer(Sub(d) Enter(d, "abc"), ok)
+        Answer(Sub(d) Enter(d, "abc"), AddressOf Ok)
         Start()
 
         Assert.Equal({"パスワードを空にする事はできません!",
@@ -201,6 +213,6 @@ Public Class JobTests
                       "入力されたパスワードは同じものと判断されました。",
                       "パスワードの作成が完了しました。",
                       "「p.t0d0dat」は、削除・変更等は行わないで下さい。",
-                      "認証しました。"}, said)
+                      "認証しました。"}, Said)
     End Sub
 End Class

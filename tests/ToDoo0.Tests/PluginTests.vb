@@ -27,20 +27,30 @@ Public Class PluginTests
         InstallPlugins("SamplePlugin.dll")
         Dim main = Start()
         Dim entry = main.プラグインPToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem)().Single(Function(i) i.Text = "今日のToDoを追加")
-        Dim said As New List(Of String)
-        Dim ok As Action(Of Form) = Sub(d)
-                                        said.Add(Message(d))
-                                        Click(d, "OK")
-                                    End Sub
 
-        Answer(ok)
+        Answer(AddressOf Ok)
         entry.PerformClick()
-        Answer(ok)
+        Answer(AddressOf Ok)
         main.プラグインPToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem)().Single(Function(i) i.Text = "インストールされているプラグイン(&I)").PerformClick()
 
         Assert.NotNull(entry.Image)
         Assert.Equal({"プラグインのToDo,サンプルプラグインから追加しました,,プラグイン,未完了"}, File.ReadAllLines(DayFile(Date.Today)))
-        Assert.Equal(CStr(Date.Today) & " にToDoを追加しました。", said(0))
-        Assert.Contains("今日のToDoを追加 : 今日の日付にサンプルのToDoを追加します : 1.0", said(1))
+        Assert.Equal(CStr(Date.Today) & " にToDoを追加しました。", Said(0))
+        Assert.Contains("今日のToDoを追加 : 今日の日付にサンプルのToDoを追加します : 1.0", Said(1))
+    End Sub
+
+    <Fact>
+    Public Sub AddForAnotherDayWritesToThatDayOnly()
+        WriteSettings(True)
+        Dim other = Date.Today.AddDays(1)
+        File.WriteAllLines(DayFile(Date.Today), {"牛乳,2本,,買い物,未完了"})
+        File.WriteAllLines(DayFile(other), {"会議,資料を作る,,仕事,未完了"})
+        Dim main = Start()
+
+        CType(main, Iplugins.Plugin.IPluginHost).Add(Nothing, "出張", "大阪", "", "仕事", CStr(other))
+
+        Assert.Equal(1, main.DataGridView1.Rows.Count)
+        Assert.Equal({"牛乳,2本,,買い物,未完了"}, File.ReadAllLines(DayFile(Date.Today)))
+        Assert.Equal({"会議,資料を作る,,仕事,未完了", "出張,大阪,,仕事,未完了"}, File.ReadAllLines(DayFile(other)))
     End Sub
 End Class

@@ -9,6 +9,8 @@ Public MustInherit Class ProgramTest
     Protected ReadOnly SaveFolder As String = Path.Combine(Path.GetTempPath(), "todoo0-" & Guid.NewGuid().ToString("N"))
     ''' <summary>The type name of each dialog that came up, in turn.</summary>
     Protected ReadOnly Seen As New List(Of String)
+    ''' <summary>The texts of the MessageBoxes answered by Ok, in turn.</summary>
+    Protected ReadOnly Said As New List(Of String)
     Private ReadOnly answers As New Queue(Of Action(Of Form))
     Private lastAnswered As Form
     Private WithEvents DialogTimer As New Timer With {.Interval = 50}
@@ -80,6 +82,12 @@ Public MustInherit Class ProgramTest
     Protected Shared Function Message(dialog As Form) As String
         Return CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog))
     End Function
+
+    ''' <summary>Notes the text of a MessageBox in Said and presses OK.</summary>
+    Protected Sub Ok(dialog As Form)
+        Said.Add(Message(dialog))
+        Click(dialog, "OK")
+    End Sub
 
     ''' <summary>Types into an InputBox and presses OK.</summary>
     Protected Shared Sub Enter(inputBox As Form, text As String)

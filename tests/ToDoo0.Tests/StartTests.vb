@@ -47,14 +47,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub ErrorWindowShowsTheExceptionOfAFailedLoad()
-        WriteSettings(True)
-        File.WriteAllLines(DayFile(Date.Today), {"a line,of three,values"})
+        File.WriteAllText(Path.Combine(AppDir, "Settings.xml"), "<SetClass><SaveFolder>" & SaveFolder & "</SaveFolder><DialogShow>yes</DialogShow></SetClass>")
 
-        ' Load fails on the short line; the form hands the exception to the program's ThreadException handler.
+        ' Load fails on the DialogShow that is no boolean; the form hands the exception to the program's ThreadException handler.
         Start()
 
         Dim shown = Application.OpenForms.OfType(Of Global.ToDoo0.ErrorForm)().First()
-        Assert.Contains("System.IndexOutOfRangeException", shown.ErrorTextBox.Text)
+        Assert.Contains("System.FormatException", shown.ErrorTextBox.Text)
         Assert.Contains("Form1_Load", shown.ErrorTextBox.Text)
     End Sub
 End Class
