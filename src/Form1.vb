@@ -14,14 +14,9 @@ Public Class Form1
 
     Public Sub Application_ThreadException( _
         ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
-        Try
-
-
-            Dim frm As New ErrorForm(e.Exception.ToString)
-            'エラーの内容をダイアログボックスで表示
-            frm.Show()
-        Finally
-        End Try
+        Dim frm As New ErrorForm(e.Exception.ToString)
+        'エラーの内容をダイアログボックスで表示
+        frm.Show()
     End Sub
 
     Public ReadOnly Property MainForm() As System.Windows.Forms.Form Implements Iplugins.Plugin.IPluginHost.MainForm
