@@ -223,7 +223,7 @@ Public Class Form1
 
             If DialogShow = True Then
                 Dim result As MsgBoxResult
-                result = CType(MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
+                result = MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo)
 
                 Select Case result
                     Case MsgBoxResult.Yes
@@ -253,7 +253,7 @@ Public Class Form1
         Try
             If DialogShow = True Then
                 Dim result As MsgBoxResult
-                result = CType(MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
+                result = MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo)
                 Select Case result
                     Case MsgBoxResult.Yes
                         CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
@@ -268,10 +268,7 @@ Public Class Form1
     End Sub
     Public Sub Save()
         'カレンダーのパスを取得
-        Dim foldate As DateTime
-        foldate = MonthCalendar1.SelectionRange.Start
-        Dim dates As String
-        dates = CType(foldate.Date, String)
+        Dim dates As String = MonthCalendar1.SelectionRange.Start.Date
         dates.Replace("/", "-")
         Dim str As String
         Dim sw As New StreamWriter(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv", False)
@@ -309,7 +306,7 @@ Public Class Form1
 
     Private Sub パスワード設定PToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles パスワード設定PToolStripMenuItem.Click
         Dim re As MsgBoxResult
-        re = CType(MessageBox.Show("パスワードを設定できます。ただし、解析できる可能性十分にあります。" & vbCrLf & "本当に設定しますか?" & vbCrLf & "(安全のために、確認ダイアログの表示をしないとされた方にも、" & vbCrLf & "表示させていただいております。)", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
+        re = MessageBox.Show("パスワードを設定できます。ただし、解析できる可能性十分にあります。" & vbCrLf & "本当に設定しますか?" & vbCrLf & "(安全のために、確認ダイアログの表示をしないとされた方にも、" & vbCrLf & "表示させていただいております。)", "ToDoo0 366", MessageBoxButtons.YesNo)
         Select Case re
             Case MsgBoxResult.Yes
                 Dim stred As String
@@ -322,8 +319,7 @@ Public Class Form1
                 stredconf = InputBox("確認用のために、再度入力してください。", "ToDoo0 366")
                 If stred = stredconf Then
                     MessageBox.Show("入力されたパスワードは同じものと判断されました。")
-                    re = CType(Nothing, MsgBoxResult)
-                    re = CType(MessageBox.Show("本当にこのパスワードに設定しますか?", "ToDoo0 366", MessageBoxButtons.YesNo), MsgBoxResult)
+                    re = MessageBox.Show("本当にこのパスワードに設定しますか?", "ToDoo0 366", MessageBoxButtons.YesNo)
                     Select Case re
                         Case MsgBoxResult.Yes
                             Dim rawstr As Byte() = Encoding.UTF8.GetBytes(stred)
