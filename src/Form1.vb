@@ -94,8 +94,7 @@ Public Class Form1
 
 
         '区切り文字を「,」に設定
-        Dim ta As String = ","
-        Dim sp As Char() = ta.ToCharArray()
+        Dim sp As Char() = ",".ToCharArray()
 
         Dim sr As New StreamReader(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv")
 
@@ -164,21 +163,20 @@ Public Class Form1
         End If
 
         '区切り文字を「,」に設定
-        Dim tas As String = ","
-        Dim sps As Char() = tas.ToCharArray()
+        Dim sp As Char() = ",".ToCharArray()
 
         Dim sr As New StreamReader(svdir.Value & "\\Files\" & dates.Replace("/", "-") & ".csv")
 
-        Dim lines As String, valuess As String()
+        Dim line As String, values As String()
         '行が取得できなくなるまで繰り返す
         While sr.Peek() >= 0
             '1行読み込む
-            lines = sr.ReadLine()
-            valuess = CsvSplit(lines, sps)
+            line = sr.ReadLine()
+            values = CsvSplit(line, sp)
             '項目が5つに満たない行(空行など)は読み飛ばす
-            If valuess Is Nothing OrElse valuess.Length < 5 Then Continue While
+            If values Is Nothing OrElse values.Length < 5 Then Continue While
 
-            CSVDataSet.CSVDataTable.AddCSVDataTableRow(valuess(0), valuess(1), valuess(2), valuess(3), valuess(4))
+            CSVDataSet.CSVDataTable.AddCSVDataTableRow(values(0), values(1), values(2), values(3), values(4))
         End While
 
         '閉じる
