@@ -2,8 +2,8 @@ Public Class StartedSettings
 
     Private Sub Cbutton_Click(sender As System.Object, e As System.EventArgs) Handles Cbutton.Click
         ' DialogResult.Yes and MsgBoxResult.Yes both have the value 6, so this comparison holds.
-        Dim [on] As MsgBoxResult = MessageBox.Show("設定をやめて終了しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
-        If [on] = MsgBoxResult.Yes Then
+        Dim result As MsgBoxResult = MessageBox.Show("設定をやめて終了しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
+        If result = MsgBoxResult.Yes Then
             End
         End If
 
@@ -19,8 +19,8 @@ Public Class StartedSettings
         SelectedSaveFolderTextBox.ReadOnly = False
 
         If (FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            Dim [on] As MsgBoxResult = MessageBox.Show("本当にこのフォルダに設定しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
-            If [on] = MsgBoxResult.Yes Then
+            Dim result As MsgBoxResult = MessageBox.Show("本当にこのフォルダに設定しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
+            If result = MsgBoxResult.Yes Then
                 SelectedSaveFolderTextBox.Text = FolderBrowserDialog1.SelectedPath
                 IO.Directory.CreateDirectory(FolderBrowserDialog1.SelectedPath & "\" & "Files")
             End If
@@ -31,8 +31,8 @@ Public Class StartedSettings
     Private Sub SelectedSaveFolderTextBox_Click(sender As System.Object, e As System.EventArgs) Handles SelectedSaveFolderTextBox.Click
         SelectedSaveFolderTextBox.ReadOnly = False
         If (FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            Dim [on] As MsgBoxResult = MessageBox.Show("本当にこのフォルダに設定しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
-            If [on] = MsgBoxResult.Yes Then
+            Dim result As MsgBoxResult = MessageBox.Show("本当にこのフォルダに設定しますか？", "ToDoo0 366", MessageBoxButtons.YesNo)
+            If result = MsgBoxResult.Yes Then
                 SelectedSaveFolderTextBox.Text = FolderBrowserDialog1.SelectedPath
             End If
         End If
