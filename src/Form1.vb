@@ -216,7 +216,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub DelButton_Click(sender As Object, e As EventArgs) Handles DelButton.Click
+    Private Sub DelButton_Click(sender As Object, e As EventArgs) Handles DelButton.Click, 削除DToolStripMenuItem.Click
         Try
 
             If DialogShow = True Then
@@ -247,23 +247,6 @@ Public Class Form1
 
     End Sub
 
-    Private Sub 削除DToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 削除DToolStripMenuItem.Click
-        Try
-            If DialogShow = True Then
-                Dim result As MsgBoxResult
-                result = MessageBox.Show("現在の行を削除します。本当によろしいですか？", "ToDoo0 366", MessageBoxButtons.YesNo)
-                Select Case result
-                    Case MsgBoxResult.Yes
-                        CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
-                End Select
-            Else
-                CSVDataTableBindingSource.RemoveAt(DataGridView1.CurrentRow.Index)
-            End If
-            Save()
-        Catch ex As NullReferenceException
-            MessageBox.Show("この行は削除できません。")
-        End Try
-    End Sub
     Public Sub Save()
         'カレンダーのパスを取得
         Dim dates As String = MonthCalendar1.SelectionRange.Start.Date
